@@ -16,7 +16,7 @@ Public Class Md5
         Dim Result As Byte() = hashAlg.ComputeHash(Buffer)
         Dim Str As String = ""
         For i As Integer = 0 To Result.Length - 1
-            Str = Str & Hex(Result(i)).ToLower
+            Str = Str & Result(i).ToString("x2")
         Next
         Return Str
     End Function

@@ -20,7 +20,7 @@ Public Class PicInfo
             Try
                 ' When profile is Nothing, reading Values throws, and the catch below shows the
                 ' no-EXIF message.
-                For Each tag As ExifValue In profile.Values
+                For Each tag As IExifValue In profile.Values
                     If (Not exifTags.Contains(tag.Tag)) Then
                         ' After the first tag, every third tag starts a new line. Other tags
                         ' follow a bar separator.

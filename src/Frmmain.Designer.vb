@@ -1,0 +1,70 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Frmmain
+    Inherits System.Windows.Forms.Form
+
+    'Form 重写 Dispose，以清理组件列表。
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Windows 窗体设计器所必需的
+    Private components As System.ComponentModel.IContainer
+
+    '注意:以下过程是 Windows 窗体设计器所必需的
+    '可以使用 Windows 窗体设计器修改它。
+    '不要使用代码编辑器修改它。
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Me.Pic1 = New System.Windows.Forms.PictureBox()
+        Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.MenuPicInfo = New System.Windows.Forms.ToolStripMenuItem()
+        CType(Me.Pic1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.ContextMenuStrip1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'Pic1
+        '
+        Me.Pic1.ContextMenuStrip = Me.ContextMenuStrip1
+        Me.Pic1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Pic1.Location = New System.Drawing.Point(0, 0)
+        Me.Pic1.Name = "Pic1"
+        Me.Pic1.Size = New System.Drawing.Size(800, 600)
+        Me.Pic1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
+        Me.Pic1.TabIndex = 0
+        Me.Pic1.TabStop = False
+        '
+        'ContextMenuStrip1
+        '
+        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuPicInfo})
+        Me.ContextMenuStrip1.Name = "ContextMenuStrip1"
+        '
+        'MenuPicInfo
+        '
+        Me.MenuPicInfo.Name = "MenuPicInfo"
+        Me.MenuPicInfo.Text = "图片信息(&I)"
+        '
+        'Frmmain
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(144.0!, 144.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Dpi
+        Me.ClientSize = New System.Drawing.Size(800, 600)
+        Me.Controls.Add(Me.Pic1)
+        Me.Name = "Frmmain"
+        Me.Text = "APV"
+        CType(Me.Pic1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ContextMenuStrip1.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents Pic1 As PictureBox
+    Friend WithEvents ContextMenuStrip1 As ContextMenuStrip
+    Friend WithEvents MenuPicInfo As ToolStripMenuItem
+End Class
