@@ -13,7 +13,7 @@ Public Class ImgConvert
                 dib2 = New FIBITMAP()
 
                 dib2 = FreeImage.LoadEx(fileName, FREE_IMAGE_LOAD_FLAGS.JPEG_FAST)
-                width1 = CInt(4UL * FreeImage.GetWidth(dib2))
+                width1 = CInt(FreeImage.GetWidth(dib2))
                 FreeImage.SaveEx(dib2, Application.StartupPath + "\temp1.jpg", FREE_IMAGE_SAVE_FLAGS.JPEG_QUALITYSUPERB, False)
                 FreeImage.UnloadEx(dib2)
             End Sub,
@@ -32,12 +32,14 @@ Public Class ImgConvert
         ' written before they are read here.
         Parallel.Invoke(
             Sub()
-                Dim img1 As New ImageMagick.MagickImage(Application.StartupPath + "\temp1.jpg")
-                count1 = img1.TotalColors
+                Using img1 As New ImageMagick.MagickImage(Application.StartupPath + "\temp1.jpg")
+                    count1 = img1.TotalColors
+                End Using
             End Sub,
             Sub()
-                Dim img2 As New ImageMagick.MagickImage(Application.StartupPath + "\temp2.jpg")
-                count2 = img2.TotalColors
+                Using img2 As New ImageMagick.MagickImage(Application.StartupPath + "\temp2.jpg")
+                    count2 = img2.TotalColors
+                End Using
             End Sub
         )
 
