@@ -9,22 +9,20 @@ Public Class ImgConvert
         ' its own temp file, so they share no state.
         Parallel.Invoke(
             Sub()
-                Dim dib2 As FIBITMAP
-                dib2 = New FIBITMAP()
+                Dim dib1 As FIBITMAP
 
-                dib2 = FreeImage.LoadEx(fileName, FREE_IMAGE_LOAD_FLAGS.JPEG_FAST)
-                width1 = CInt(FreeImage.GetWidth(dib2))
-                FreeImage.SaveEx(dib2, Application.StartupPath + "\temp1.jpg", FREE_IMAGE_SAVE_FLAGS.JPEG_QUALITYSUPERB, False)
-                FreeImage.UnloadEx(dib2)
+                dib1 = FreeImage.LoadEx(fileName, FREE_IMAGE_LOAD_FLAGS.JPEG_FAST)
+                width1 = CInt(FreeImage.GetWidth(dib1))
+                FreeImage.SaveEx(dib1, Application.StartupPath + "\temp1.jpg", FREE_IMAGE_SAVE_FLAGS.JPEG_QUALITYSUPERB, False)
+                FreeImage.UnloadEx(dib1)
             End Sub,
             Sub()
-                Dim dib1 As FIBITMAP
-                dib1 = New FIBITMAP()
+                Dim dib2 As FIBITMAP
 
-                dib1 = FreeImage.LoadEx(fileName, FREE_IMAGE_LOAD_FLAGS.JPEG_ACCURATE)
-                width2 = CInt(FreeImage.GetWidth(dib1))
-                FreeImage.SaveEx(dib1, Application.StartupPath + "\temp2.jpg", FREE_IMAGE_SAVE_FLAGS.JPEG_QUALITYSUPERB, False)
-                FreeImage.UnloadEx(dib1)
+                dib2 = FreeImage.LoadEx(fileName, FREE_IMAGE_LOAD_FLAGS.JPEG_ACCURATE)
+                width2 = CInt(FreeImage.GetWidth(dib2))
+                FreeImage.SaveEx(dib2, Application.StartupPath + "\temp2.jpg", FREE_IMAGE_SAVE_FLAGS.JPEG_QUALITYSUPERB, False)
+                FreeImage.UnloadEx(dib2)
             End Sub
         )
 
